@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" CodeFile="trialinformation.aspx.vb" Inherits="help_trialinformation" ViewStateEncryptionMode="Always" %>
+<%@ Page Language="VB" AutoEventWireup="false" CodeBehind="trialinformation.aspx.vb" Inherits="help_trialinformation" ViewStateEncryptionMode="Always" %>
 
 <html xmlns="http://www.w3.org/1999/xhtml">
 <head id="Head1" runat="server">

@@ -1,4 +1,4 @@
-Partial Class help_trialinformation
+Partial Public Class help_trialinformation
     Inherits System.Web.UI.Page
 
     Protected WithEvents litHead As Global.System.Web.UI.WebControls.Literal
