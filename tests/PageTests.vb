@@ -9,7 +9,7 @@ Public Class PageTests
 
     Public Sub New(site As Site)
         Client = site.Client
-        Html = Client.GetStringAsync("trialinformation.aspx").Result
+        Html = site.Html
     End Sub
 
     <Fact>
